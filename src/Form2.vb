@@ -240,7 +240,7 @@ Public Class Form2
         ' Only fully selected rows are in SelectedRows. A selected cell alone deletes nothing.
         For Each row As DataGridViewRow In DataGridView1.SelectedRows
             If (Not row.IsNewRow) Then
-                DataGridView1.Rows.Remove(row)
+                CType(row.DataBoundItem, DataRowView).Delete()
             End If
         Next
 
