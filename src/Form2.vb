@@ -212,6 +212,7 @@ Public Class Form2
         If DataGridView1.Rows.Count = 0 Then
             Dim DR1 As DataRow = Dt_I.NewRow
             Dt_I.Rows.Add(DR1)
+            DataGridView1.CurrentCell = DataGridView1(0, 0)
             Exit Sub
         End If
 
@@ -313,6 +314,7 @@ Public Class Form2
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
+        DataGridView1.DataSource = Nothing
         Dt_I.Rows.Clear()
         Dt_I.Columns.Clear()
         Dt_I.Columns.Add("Code")

@@ -28,7 +28,6 @@ Public Class Form2Tests
         Using d = Shown()
             d.Button1.PerformClick()
             d.Dt_I.Rows(0)(0) = "C2"
-            d.DataGridView1.CurrentCell = d.DataGridView1(0, 0)
             d.Button1.PerformClick()
             Assert.Equal({"", "C2"}, d.Dt_I.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()))
             d.DataGridView1.ClearSelection()
@@ -40,14 +39,20 @@ Public Class Form2Tests
     End Sub
 
     <Fact>
-    Public Sub SampleFillsTheTune()
+    Public Sub SampleFillsTheTuneAfterAWiderCsv()
+        Dim name = TempCsv()
+        File.WriteAllText(name, "E3,300" & vbCrLf & "ド,200,休" & vbCrLf & "A4,400" & vbCrLf, ShiftJis)
         Using d = Shown()
+            LoadCsv(d, name)
             d.Button7.PerformClick()
+            Application.DoEvents()
+            Assert.Equal({"Code", "Length"}, d.DataGridView1.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
             Assert.Equal(47, d.DataGridView1.RowCount)
             Assert.Equal({"C2", "500"}, d.Dt_I.Rows(0).ItemArray)
             Assert.Equal({"C2", "1000"}, d.Dt_I.Rows(46).ItemArray)
             Assert.Equal("47", d.DataGridView1.Rows(46).HeaderCell.Value)
         End Using
+        File.Delete(name)
     End Sub
 
     <Fact>
